@@ -13,6 +13,10 @@ Partial Public Class [Global]
         InitializeComponent()
     End Sub
 
+    Private Sub InitializeComponent()
+
+    End Sub
+
     Sub Application_Start(ByVal sender As Object, ByVal e As EventArgs)
         ' Fires when the application is started
     End Sub

@@ -1,0 +1,1 @@
+<%@ Page Inherits="vbDHTML._Default" AutoEventWireup="false" %>
