@@ -1,4 +1,5 @@
 Imports System.Net.Http
+Imports System.Text.RegularExpressions
 Imports Xunit
 
 Public Class SiteTests
@@ -12,6 +13,21 @@ Public Class SiteTests
         Using client As New HttpClient()
             client.DefaultRequestHeaders.UserAgent.ParseAdd(agent)
             Assert.Contains(expected, Await client.GetStringAsync(Site & "Default.aspx"))
+        End Using
+    End Function
+
+    <Fact>
+    Public Async Function WebForm2KeepsNamesAcrossPostBack() As Task
+        Using client As New HttpClient()
+            Dim page = Await client.GetStringAsync(Site & "WebForm2.aspx")
+            Dim fields As New Dictionary(Of String, String) From {{"txtFirstName", "Ada"}, {"txtLastName", "Lovelace"}}
+            For Each hidden As Match In Regex.Matches(page, "name=""(__\w+)"" id=""\1"" value=""([^""]*)""")
+                fields(hidden.Groups(1).Value) = hidden.Groups(2).Value
+            Next
+            Dim response = Await client.PostAsync(Site & "WebForm2.aspx", New FormUrlEncodedContent(fields))
+            Dim body = Await response.Content.ReadAsStringAsync()
+            Assert.Contains("value=""Ada"" name=""txtFirstName""", body)
+            Assert.Contains("value=""Lovelace"" name=""txtLastName""", body)
         End Using
     End Function
 End Class
