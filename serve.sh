@@ -2,7 +2,8 @@
 # Builds the site and serves it on 127.0.0.1:${PORT:-8080}; with a command, runs it while the site is up.
 set -e
 cd "$(dirname "$0")"
-export PORT=${PORT:-8080} SITE_URL=http://127.0.0.1:$PORT/
+PORT=${PORT:-8080}
+export PORT SITE_URL=http://127.0.0.1:$PORT/
 dotnet build src -nologo -v q
 dir=$(mktemp -d)
 trap 'kill $(cat "$dir/nginx.pid") $mono 2>/dev/null; rm -rf "$dir"' EXIT
